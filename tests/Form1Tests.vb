@@ -68,11 +68,16 @@ Public Class Form1Tests
         Return File.ReadAllLines(Path.Combine(folder, "opened.log"))
     End Function
 
+    ' Every button but Connect.
+    Private Function OtherButtons() As Button()
+        Return {form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9}
+    End Function
+
     Private Sub AssertNotConnected()
         Assert.Equal("GTA San Andreas not connected", form.Label1.Text)
         Assert.Equal(Drawing.Color.Red, form.Label1.ForeColor)
         Assert.True(form.Button1.Enabled)
-        For Each button In {form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9}
+        For Each button In OtherButtons()
             Assert.False(button.Enabled)
             Assert.DoesNotContain("Button", button.Text)
         Next
@@ -97,7 +102,7 @@ Public Class Form1Tests
         Assert.Equal("GTA San Andreas conected successfull", form.Label1.Text)
         Assert.Equal(Drawing.Color.Green, form.Label1.ForeColor)
         Assert.False(form.Button1.Enabled)
-        For Each button In {form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9}
+        For Each button In OtherButtons()
             Assert.True(button.Enabled)
         Next
     End Sub
