@@ -128,11 +128,12 @@ Public Class Form1
         Process.Start("Backup.bat")
         Thread.Sleep(500)
         My.Computer.FileSystem.RenameFile("Backup.bat", "Backup.dll")
-        ' When .cs files exist, the script runs a second time, without the pauses used above.
+        ' When .cs files exist, the script runs a second time, with a pause before the rename back.
         If Dir("cleo\*.cs") <> "" Then
             If Dir("cleo\*.*") <> "" Then
                 My.Computer.FileSystem.RenameFile("Backup.dll", "Backup.bat")
                 Process.Start("Backup.bat")
+                Thread.Sleep(500)
                 My.Computer.FileSystem.RenameFile("Backup.bat", "Backup.dll")
                 MsgBox("Todos mods foram salvos com sucesso")
             Else
