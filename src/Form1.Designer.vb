@@ -23,164 +23,164 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Button7 = New System.Windows.Forms.Button()
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.Button8 = New System.Windows.Forms.Button()
-        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
-        Me.Button9 = New System.Windows.Forms.Button()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ConnectButton = New System.Windows.Forms.Button()
+        Me.StatusLabel = New System.Windows.Forms.Label()
+        Me.StartGameButton = New System.Windows.Forms.Button()
+        Me.EnableScriptsButton = New System.Windows.Forms.Button()
+        Me.DisableScriptsButton = New System.Windows.Forms.Button()
+        Me.BackupButton = New System.Windows.Forms.Button()
+        Me.DeleteModsButton = New System.Windows.Forms.Button()
+        Me.BackgroundPictureBox = New System.Windows.Forms.PictureBox()
+        Me.DisconnectButton = New System.Windows.Forms.Button()
+        Me.DownloadPictureBox = New System.Windows.Forms.PictureBox()
+        Me.RestoreButton = New System.Windows.Forms.Button()
+        Me.AuthorLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.DeleteSavesButton = New System.Windows.Forms.Button()
+        CType(Me.BackgroundPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DownloadPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Button1
+        'ConnectButton
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 206)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ConnectButton.Location = New System.Drawing.Point(12, 206)
+        Me.ConnectButton.Name = "ConnectButton"
+        Me.ConnectButton.Size = New System.Drawing.Size(75, 23)
+        Me.ConnectButton.TabIndex = 0
+        Me.ConnectButton.Text = "Button1"
+        Me.ConnectButton.UseVisualStyleBackColor = True
         '
-        'Label1
+        'StatusLabel
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(12, 238)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(39, 13)
-        Me.Label1.TabIndex = 1
-        Me.Label1.Text = "Label1"
+        Me.StatusLabel.AutoSize = True
+        Me.StatusLabel.Location = New System.Drawing.Point(12, 238)
+        Me.StatusLabel.Name = "StatusLabel"
+        Me.StatusLabel.Size = New System.Drawing.Size(39, 13)
+        Me.StatusLabel.TabIndex = 1
+        Me.StatusLabel.Text = "Label1"
         '
-        'Button2
+        'StartGameButton
         '
-        Me.Button2.Location = New System.Drawing.Point(259, 225)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(147, 25)
-        Me.Button2.TabIndex = 2
-        Me.Button2.Text = "Button2"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.StartGameButton.Location = New System.Drawing.Point(259, 225)
+        Me.StartGameButton.Name = "StartGameButton"
+        Me.StartGameButton.Size = New System.Drawing.Size(147, 25)
+        Me.StartGameButton.TabIndex = 2
+        Me.StartGameButton.Text = "Button2"
+        Me.StartGameButton.UseVisualStyleBackColor = True
         '
-        'Button3
+        'EnableScriptsButton
         '
-        Me.Button3.Location = New System.Drawing.Point(259, 194)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(147, 25)
-        Me.Button3.TabIndex = 3
-        Me.Button3.Text = "Button3"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.EnableScriptsButton.Location = New System.Drawing.Point(259, 194)
+        Me.EnableScriptsButton.Name = "EnableScriptsButton"
+        Me.EnableScriptsButton.Size = New System.Drawing.Size(147, 25)
+        Me.EnableScriptsButton.TabIndex = 3
+        Me.EnableScriptsButton.Text = "Button3"
+        Me.EnableScriptsButton.UseVisualStyleBackColor = True
         '
-        'Button4
+        'DisableScriptsButton
         '
-        Me.Button4.Location = New System.Drawing.Point(259, 163)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(147, 25)
-        Me.Button4.TabIndex = 4
-        Me.Button4.Text = "Button4"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.DisableScriptsButton.Location = New System.Drawing.Point(259, 163)
+        Me.DisableScriptsButton.Name = "DisableScriptsButton"
+        Me.DisableScriptsButton.Size = New System.Drawing.Size(147, 25)
+        Me.DisableScriptsButton.TabIndex = 4
+        Me.DisableScriptsButton.Text = "Button4"
+        Me.DisableScriptsButton.UseVisualStyleBackColor = True
         '
-        'Button5
+        'BackupButton
         '
-        Me.Button5.Location = New System.Drawing.Point(259, 101)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(147, 25)
-        Me.Button5.TabIndex = 5
-        Me.Button5.Text = "Button5"
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.BackupButton.Location = New System.Drawing.Point(259, 101)
+        Me.BackupButton.Name = "BackupButton"
+        Me.BackupButton.Size = New System.Drawing.Size(147, 25)
+        Me.BackupButton.TabIndex = 5
+        Me.BackupButton.Text = "Button5"
+        Me.BackupButton.UseVisualStyleBackColor = True
         '
-        'Button6
+        'DeleteModsButton
         '
-        Me.Button6.Location = New System.Drawing.Point(259, 70)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(147, 25)
-        Me.Button6.TabIndex = 6
-        Me.Button6.Text = "Button6"
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.DeleteModsButton.Location = New System.Drawing.Point(259, 70)
+        Me.DeleteModsButton.Name = "DeleteModsButton"
+        Me.DeleteModsButton.Size = New System.Drawing.Size(147, 25)
+        Me.DeleteModsButton.TabIndex = 6
+        Me.DeleteModsButton.Text = "Button6"
+        Me.DeleteModsButton.UseVisualStyleBackColor = True
         '
-        'PictureBox1
+        'BackgroundPictureBox
         '
-        Me.PictureBox1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(-2, -5)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(425, 287)
-        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox1.TabIndex = 7
-        Me.PictureBox1.TabStop = False
+        Me.BackgroundPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.BackgroundPictureBox.Image = CType(resources.GetObject("BackgroundPictureBox.Image"), System.Drawing.Image)
+        Me.BackgroundPictureBox.Location = New System.Drawing.Point(-2, -5)
+        Me.BackgroundPictureBox.Name = "BackgroundPictureBox"
+        Me.BackgroundPictureBox.Size = New System.Drawing.Size(425, 287)
+        Me.BackgroundPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.BackgroundPictureBox.TabIndex = 7
+        Me.BackgroundPictureBox.TabStop = False
         '
-        'Button7
+        'DisconnectButton
         '
-        Me.Button7.Location = New System.Drawing.Point(93, 206)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(75, 23)
-        Me.Button7.TabIndex = 8
-        Me.Button7.Text = "Button7"
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.DisconnectButton.Location = New System.Drawing.Point(93, 206)
+        Me.DisconnectButton.Name = "DisconnectButton"
+        Me.DisconnectButton.Size = New System.Drawing.Size(75, 23)
+        Me.DisconnectButton.TabIndex = 8
+        Me.DisconnectButton.Text = "Button7"
+        Me.DisconnectButton.UseVisualStyleBackColor = True
         '
-        'PictureBox2
+        'DownloadPictureBox
         '
-        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
-        Me.PictureBox2.Location = New System.Drawing.Point(12, 92)
-        Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(156, 34)
-        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PictureBox2.TabIndex = 9
-        Me.PictureBox2.TabStop = False
+        Me.DownloadPictureBox.Image = CType(resources.GetObject("DownloadPictureBox.Image"), System.Drawing.Image)
+        Me.DownloadPictureBox.Location = New System.Drawing.Point(12, 92)
+        Me.DownloadPictureBox.Name = "DownloadPictureBox"
+        Me.DownloadPictureBox.Size = New System.Drawing.Size(156, 34)
+        Me.DownloadPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.DownloadPictureBox.TabIndex = 9
+        Me.DownloadPictureBox.TabStop = False
         '
-        'Button8
+        'RestoreButton
         '
-        Me.Button8.Location = New System.Drawing.Point(259, 132)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(147, 25)
-        Me.Button8.TabIndex = 10
-        Me.Button8.Text = "Button8"
-        Me.Button8.UseVisualStyleBackColor = True
+        Me.RestoreButton.Location = New System.Drawing.Point(259, 132)
+        Me.RestoreButton.Name = "RestoreButton"
+        Me.RestoreButton.Size = New System.Drawing.Size(147, 25)
+        Me.RestoreButton.TabIndex = 10
+        Me.RestoreButton.Text = "Button8"
+        Me.RestoreButton.UseVisualStyleBackColor = True
         '
-        'LinkLabel2
+        'AuthorLinkLabel
         '
-        Me.LinkLabel2.AutoSize = True
-        Me.LinkLabel2.LinkArea = New System.Windows.Forms.LinkArea(16, 7)
-        Me.LinkLabel2.Location = New System.Drawing.Point(271, 258)
-        Me.LinkLabel2.Name = "LinkLabel2"
-        Me.LinkLabel2.Size = New System.Drawing.Size(141, 17)
-        Me.LinkLabel2.TabIndex = 12
-        Me.LinkLabel2.TabStop = True
-        Me.LinkLabel2.Text = "Copyrights 2015 TomVale"
-        Me.LinkLabel2.UseCompatibleTextRendering = True
+        Me.AuthorLinkLabel.AutoSize = True
+        Me.AuthorLinkLabel.LinkArea = New System.Windows.Forms.LinkArea(16, 7)
+        Me.AuthorLinkLabel.Location = New System.Drawing.Point(271, 258)
+        Me.AuthorLinkLabel.Name = "AuthorLinkLabel"
+        Me.AuthorLinkLabel.Size = New System.Drawing.Size(141, 17)
+        Me.AuthorLinkLabel.TabIndex = 12
+        Me.AuthorLinkLabel.TabStop = True
+        Me.AuthorLinkLabel.Text = "Copyrights 2015 TomVale"
+        Me.AuthorLinkLabel.UseCompatibleTextRendering = True
         '
-        'Button9
+        'DeleteSavesButton
         '
-        Me.Button9.Location = New System.Drawing.Point(12, 175)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(156, 25)
-        Me.Button9.TabIndex = 13
-        Me.Button9.Text = "Button9"
-        Me.Button9.UseVisualStyleBackColor = True
+        Me.DeleteSavesButton.Location = New System.Drawing.Point(12, 175)
+        Me.DeleteSavesButton.Name = "DeleteSavesButton"
+        Me.DeleteSavesButton.Size = New System.Drawing.Size(156, 25)
+        Me.DeleteSavesButton.TabIndex = 13
+        Me.DeleteSavesButton.Text = "Button9"
+        Me.DeleteSavesButton.UseVisualStyleBackColor = True
         '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(418, 280)
-        Me.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.LinkLabel2)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.DeleteSavesButton)
+        Me.Controls.Add(Me.AuthorLinkLabel)
+        Me.Controls.Add(Me.RestoreButton)
+        Me.Controls.Add(Me.DownloadPictureBox)
+        Me.Controls.Add(Me.DisconnectButton)
+        Me.Controls.Add(Me.DeleteModsButton)
+        Me.Controls.Add(Me.BackupButton)
+        Me.Controls.Add(Me.DisableScriptsButton)
+        Me.Controls.Add(Me.EnableScriptsButton)
+        Me.Controls.Add(Me.StartGameButton)
+        Me.Controls.Add(Me.StatusLabel)
+        Me.Controls.Add(Me.ConnectButton)
+        Me.Controls.Add(Me.BackgroundPictureBox)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(434, 318)
@@ -189,24 +189,24 @@ Partial Class Form1
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "CLEO Tool by TomVale"
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BackgroundPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DownloadPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button7 As System.Windows.Forms.Button
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button8 As System.Windows.Forms.Button
-    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
-    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents ConnectButton As System.Windows.Forms.Button
+    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents StartGameButton As System.Windows.Forms.Button
+    Friend WithEvents EnableScriptsButton As System.Windows.Forms.Button
+    Friend WithEvents DisableScriptsButton As System.Windows.Forms.Button
+    Friend WithEvents BackupButton As System.Windows.Forms.Button
+    Friend WithEvents DeleteModsButton As System.Windows.Forms.Button
+    Friend WithEvents BackgroundPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents DisconnectButton As System.Windows.Forms.Button
+    Friend WithEvents DownloadPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents RestoreButton As System.Windows.Forms.Button
+    Friend WithEvents AuthorLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents DeleteSavesButton As System.Windows.Forms.Button
 
 End Class

@@ -6,25 +6,25 @@ Public Class Form1
         ' closes.
         If Dir("gta_sa.exe") <> "" Then
             If Dir("vorbisFile.dll") <> "" Then
-                Button2.Text = "Start Game"
-                Button2.Enabled = False
-                Button1.Text = "Connect"
-                Label1.Text = "GTA San Andreas not connected"
-                Label1.ForeColor = Color.Red
-                Button3.Text = "Enable Scripts CLEO"
-                Button3.Enabled = False
-                Button4.Text = "Disable Scripts CLEO"
-                Button4.Enabled = False
-                Button5.Text = "Make CLEO Mods backup"
-                Button5.Enabled = False
-                Button6.Text = "Delete all mods"
-                Button6.Enabled = False
-                Button7.Text = "Disconect"
-                Button7.Enabled = False
-                Button8.Text = "Restore Scripts Backup"
-                Button8.Enabled = False
-                Button9.Text = "Delete CLEO temp saves"
-                Button9.Enabled = False
+                StartGameButton.Text = "Start Game"
+                StartGameButton.Enabled = False
+                ConnectButton.Text = "Connect"
+                StatusLabel.Text = "GTA San Andreas not connected"
+                StatusLabel.ForeColor = Color.Red
+                EnableScriptsButton.Text = "Enable Scripts CLEO"
+                EnableScriptsButton.Enabled = False
+                DisableScriptsButton.Text = "Disable Scripts CLEO"
+                DisableScriptsButton.Enabled = False
+                BackupButton.Text = "Make CLEO Mods backup"
+                BackupButton.Enabled = False
+                DeleteModsButton.Text = "Delete all mods"
+                DeleteModsButton.Enabled = False
+                DisconnectButton.Text = "Disconect"
+                DisconnectButton.Enabled = False
+                RestoreButton.Text = "Restore Scripts Backup"
+                RestoreButton.Enabled = False
+                DeleteSavesButton.Text = "Delete CLEO temp saves"
+                DeleteSavesButton.Enabled = False
             Else
                 MsgBox("Verifique o diretorio do seu jogo")
                 Me.Close()
@@ -35,73 +35,73 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub ConnectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectButton.Click
         ' Disabled first so a second click cannot queue another three-second check. It is
         ' re-enabled only when a check fails.
-        Button1.Enabled = False
+        ConnectButton.Enabled = False
         If Dir("gta_sa.exe") <> "" Then
             If Dir("vorbisFile.dll") <> "" Then
                 ' This blocks the UI thread, so the window stops responding for three seconds.
                 Thread.Sleep(3000)
-                Button2.Text = "Start Game"
-                Button2.Enabled = True
-                Button1.Enabled = False
-                Label1.Text = "GTA San Andreas conected successfull"
-                Label1.ForeColor = Color.Green
-                Button3.Text = "Enable Scripts CLEO"
-                Button3.Enabled = True
-                Button4.Text = "Disable Scripts CLEO"
-                Button4.Enabled = True
-                Button5.Text = "Make CLEO Mods backup"
-                Button5.Enabled = True
-                Button6.Text = "Delete all mods"
-                Button6.Enabled = True
-                Button7.Text = "Disconect"
-                Button7.Enabled = True
-                Button8.Text = "Restore Scripts Backup"
-                Button8.Enabled = True
-                Button9.Text = "Delete CLEO temp saves"
-                Button9.Enabled = True
+                StartGameButton.Text = "Start Game"
+                StartGameButton.Enabled = True
+                ConnectButton.Enabled = False
+                StatusLabel.Text = "GTA San Andreas conected successfull"
+                StatusLabel.ForeColor = Color.Green
+                EnableScriptsButton.Text = "Enable Scripts CLEO"
+                EnableScriptsButton.Enabled = True
+                DisableScriptsButton.Text = "Disable Scripts CLEO"
+                DisableScriptsButton.Enabled = True
+                BackupButton.Text = "Make CLEO Mods backup"
+                BackupButton.Enabled = True
+                DeleteModsButton.Text = "Delete all mods"
+                DeleteModsButton.Enabled = True
+                DisconnectButton.Text = "Disconect"
+                DisconnectButton.Enabled = True
+                RestoreButton.Text = "Restore Scripts Backup"
+                RestoreButton.Enabled = True
+                DeleteSavesButton.Text = "Delete CLEO temp saves"
+                DeleteSavesButton.Enabled = True
             Else
 
                 MsgBox("Nao foi possivel fazer a conexão")
-                Button1.Enabled = True
+                ConnectButton.Enabled = True
             End If
         Else
             MsgBox("Nao foi possivel fazer a conexão")
-            Button1.Enabled = True
+            ConnectButton.Enabled = True
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+    Private Sub DownloadPictureBox_Click(sender As Object, e As EventArgs) Handles DownloadPictureBox.Click
         Process.Start("http://cleo.li/cleo4/CLEO4_setup.exe")
     End Sub
     ''' <summary>
     ''' Returns every button to the state set at load, except Connect, which stays clickable.
     ''' </summary>
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Button2.Text = "Start Game"
-        Button2.Enabled = False
-        Button1.Text = "Connect"
-        Button1.Enabled = True
-        Label1.Text = "GTA San Andreas not connected"
-        Label1.ForeColor = Color.Red
-        Button3.Text = "Enable Scripts CLEO"
-        Button3.Enabled = False
-        Button4.Text = "Disable Scripts CLEO"
-        Button4.Enabled = False
-        Button5.Text = "Make CLEO Mods backup"
-        Button5.Enabled = False
-        Button6.Text = "Delete all mods"
-        Button6.Enabled = False
-        Button7.Text = "Disconect"
-        Button7.Enabled = False
-        Button8.Text = "Restore Scripts Backup"
-        Button8.Enabled = False
-        Button9.Text = "Delete CLEO temp saves"
-        Button9.Enabled = False
+    Private Sub DisconnectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisconnectButton.Click
+        StartGameButton.Text = "Start Game"
+        StartGameButton.Enabled = False
+        ConnectButton.Text = "Connect"
+        ConnectButton.Enabled = True
+        StatusLabel.Text = "GTA San Andreas not connected"
+        StatusLabel.ForeColor = Color.Red
+        EnableScriptsButton.Text = "Enable Scripts CLEO"
+        EnableScriptsButton.Enabled = False
+        DisableScriptsButton.Text = "Disable Scripts CLEO"
+        DisableScriptsButton.Enabled = False
+        BackupButton.Text = "Make CLEO Mods backup"
+        BackupButton.Enabled = False
+        DeleteModsButton.Text = "Delete all mods"
+        DeleteModsButton.Enabled = False
+        DisconnectButton.Text = "Disconect"
+        DisconnectButton.Enabled = False
+        RestoreButton.Text = "Restore Scripts Backup"
+        RestoreButton.Enabled = False
+        DeleteSavesButton.Text = "Delete CLEO temp saves"
+        DeleteSavesButton.Enabled = False
     End Sub
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub DeleteModsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteModsButton.Click
         ' The check needs at least one .cs file, but every file in the folder is then deleted,
         ' whatever its type.
         If Dir("cleo\*.cs") <> "" Then
@@ -121,7 +121,7 @@ Public Class Form1
     ''' back. Process.Start does not wait for the script to finish. If Backup.bat is already there,
     ''' the rename throws and the steps after it are skipped.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub BackupButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupButton.Click
         My.Computer.FileSystem.CopyFile("vorbisFile.dll", "c:\GtaTool\vorbisFile.dll", FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.DoNothing)
         My.Computer.FileSystem.RenameFile("Backup.dll", "Backup.bat")
         Thread.Sleep(500)
@@ -147,7 +147,7 @@ Public Class Form1
     ''' This uses the same rename, run and rename-back pattern as the backup. The message appears
     ''' whether or not the script succeeded.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub DisableScriptsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableScriptsButton.Click
         My.Computer.FileSystem.RenameFile("Desativar.dll", "Desativar.bat")
         Thread.Sleep(500)
         Process.Start("Desativar.bat")
@@ -155,7 +155,7 @@ Public Class Form1
         My.Computer.FileSystem.RenameFile("Desativar.bat", "Desativar.dll")
         MsgBox("Livraria CLEO está desativada")
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub EnableScriptsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableScriptsButton.Click
         My.Computer.FileSystem.RenameFile("Ativar.dll", "Ativar.bat")
         Thread.Sleep(500)
         Process.Start("Ativar.bat")
@@ -163,11 +163,11 @@ Public Class Form1
         My.Computer.FileSystem.RenameFile("Ativar.bat", "Ativar.dll")
         MsgBox("Livraria CLEO está ativada")
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub StartGameButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartGameButton.Click
         Process.Start("gta_sa.exe")
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+    Private Sub RestoreButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreButton.Click
         ' Restore runs only when at least one .bak file is in the CLEOTool folder.
         If Dir("CLEOTool\*.bak") <> "" Then
             If Dir("CLEOTool\*.bak") <> "" Then
@@ -187,12 +187,12 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+    Private Sub AuthorLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles AuthorLinkLabel.LinkClicked
         Process.Start("http://forum.example/user/tomvale/")
         Process.Start("http://tomvale-mods.example/")
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+    Private Sub DeleteSavesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSavesButton.Click
         ' Only .sav files in this folder are deleted; other files stay.
         If Dir("cleo\cleo_saves\*.sav") <> "" Then
             Kill("cleo\cleo_saves\*.sav")

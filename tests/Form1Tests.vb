@@ -48,7 +48,7 @@ Public Class Form1Tests
 
     Private Sub Connect()
         Start()
-        form.Button1.PerformClick()
+        form.ConnectButton.PerformClick()
     End Sub
 
     Private Function Click(button As Button) As String
@@ -70,13 +70,13 @@ Public Class Form1Tests
 
     ' Every button but Connect.
     Private Function OtherButtons() As Button()
-        Return {form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9}
+        Return {form.StartGameButton, form.EnableScriptsButton, form.DisableScriptsButton, form.BackupButton, form.DeleteModsButton, form.DisconnectButton, form.RestoreButton, form.DeleteSavesButton}
     End Function
 
     Private Sub AssertNotConnected()
-        Assert.Equal("GTA San Andreas not connected", form.Label1.Text)
-        Assert.Equal(Drawing.Color.Red, form.Label1.ForeColor)
-        Assert.True(form.Button1.Enabled)
+        Assert.Equal("GTA San Andreas not connected", form.StatusLabel.Text)
+        Assert.Equal(Drawing.Color.Red, form.StatusLabel.ForeColor)
+        Assert.True(form.ConnectButton.Enabled)
         For Each button In OtherButtons()
             Assert.False(button.Enabled)
             Assert.DoesNotContain("Button", button.Text)
@@ -99,9 +99,9 @@ Public Class Form1Tests
     <Fact>
     Public Sub Connect_EnablesEveryJob()
         Connect()
-        Assert.Equal("GTA San Andreas conected successfull", form.Label1.Text)
-        Assert.Equal(Drawing.Color.Green, form.Label1.ForeColor)
-        Assert.False(form.Button1.Enabled)
+        Assert.Equal("GTA San Andreas conected successfull", form.StatusLabel.Text)
+        Assert.Equal(Drawing.Color.Green, form.StatusLabel.ForeColor)
+        Assert.False(form.ConnectButton.Enabled)
         For Each button In OtherButtons()
             Assert.True(button.Enabled)
         Next
@@ -111,25 +111,25 @@ Public Class Form1Tests
     Public Sub Connect_WhenGameFileGone_FailsAndStaysClickable()
         Start()
         File.Delete(Path.Combine(folder, "gta_sa.exe"))
-        Assert.Equal("Nao foi possivel fazer a conexão", Click(form.Button1))
-        Assert.True(form.Button1.Enabled)
+        Assert.Equal("Nao foi possivel fazer a conexão", Click(form.ConnectButton))
+        Assert.True(form.ConnectButton.Enabled)
     End Sub
 
     <Fact>
     Public Sub Disconnect_ReturnsToStartState()
         Connect()
-        Assert.Equal("", Click(form.Button7))
+        Assert.Equal("", Click(form.DisconnectButton))
         AssertNotConnected()
     End Sub
 
     <Fact>
     Public Sub DeleteAllMods_DeletesEveryFileInCleo()
         Connect()
-        Assert.Equal("Nao existem mods no seu jogo", Click(form.Button6))
+        Assert.Equal("Nao existem mods no seu jogo", Click(form.DeleteModsButton))
         Write("cleo\a.cs")
         Write("cleo\readme.txt")
         Write("cleo\cleo_saves\1.sav")
-        Assert.Equal("Todos mods foram removidos", Click(form.Button6))
+        Assert.Equal("Todos mods foram removidos", Click(form.DeleteModsButton))
         Assert.Empty(Directory.GetFiles(Path.Combine(folder, "cleo")))
         Assert.True(Exists("cleo/cleo_saves/1.sav"))
     End Sub
@@ -138,9 +138,9 @@ Public Class Form1Tests
     Public Sub DeleteTempSaves_DeletesOnlySaves()
         Connect()
         Write("cleo\cleo_saves\notes.txt")
-        Assert.Equal("Nao existem saves temporarios no seu jogo", Click(form.Button9))
+        Assert.Equal("Nao existem saves temporarios no seu jogo", Click(form.DeleteSavesButton))
         Write("cleo\cleo_saves\1.sav")
-        Assert.Equal("Todos saves temporarios foram removidos", Click(form.Button9))
+        Assert.Equal("Todos saves temporarios foram removidos", Click(form.DeleteSavesButton))
         Assert.False(Exists("cleo/cleo_saves/1.sav"))
         Assert.True(Exists("cleo/cleo_saves/notes.txt"))
     End Sub
@@ -148,22 +148,22 @@ Public Class Form1Tests
     <Fact>
     Public Sub StartGame_OpensTheGame()
         Connect()
-        Click(form.Button2)
+        Click(form.StartGameButton)
         Assert.Equal({"gta_sa.exe"}, Opened())
     End Sub
 
     <Fact>
     Public Sub DownloadPicture_OpensSetupLink()
         Start()
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.PictureBox2, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.DownloadPictureBox, {EventArgs.Empty})
         Assert.Equal({"http://cleo.li/cleo4/CLEO4_setup.exe"}, Opened())
     End Sub
 
     <Fact>
     Public Sub AuthorLink_OpensBothLinks()
         Start()
-        Dim args As New LinkLabelLinkClickedEventArgs(form.LinkLabel2.Links(0))
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.LinkLabel2, {args})
+        Dim args As New LinkLabelLinkClickedEventArgs(form.AuthorLinkLabel.Links(0))
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.AuthorLinkLabel, {args})
         Assert.Equal({"http://forum.example/user/tomvale/", "http://tomvale-mods.example/"}, Opened())
     End Sub
 
@@ -171,7 +171,7 @@ Public Class Form1Tests
     Public Sub Disable_MovesLibraryToCleoTool()
         Write("cleo.asi")
         Connect()
-        Assert.Equal("Livraria CLEO está desativada", Click(form.Button4))
+        Assert.Equal("Livraria CLEO está desativada", Click(form.DisableScriptsButton))
         Assert.True(Exists("CLEOTool/cleo.asi"))
         Assert.False(Exists("cleo.asi"))
         Assert.True(Exists("Desativar.dll"))
@@ -181,7 +181,7 @@ Public Class Form1Tests
     Public Sub Enable_MovesLibraryBack()
         Write("CLEOTool\cleo.asi")
         Connect()
-        Assert.Equal("Livraria CLEO está ativada", Click(form.Button3))
+        Assert.Equal("Livraria CLEO está ativada", Click(form.EnableScriptsButton))
         Assert.True(Exists("cleo.asi"))
         Assert.False(Exists("CLEOTool/cleo.asi"))
     End Sub
@@ -189,10 +189,10 @@ Public Class Form1Tests
     <Fact>
     Public Sub Backup_SavesScriptsAsBak()
         Connect()
-        Assert.Equal("Nao existem mods no seu jogo", Click(form.Button5))
+        Assert.Equal("Nao existem mods no seu jogo", Click(form.BackupButton))
         Write("cleo\a.cs", "A")
         Write("cleo\b.cs", "B")
-        Assert.Equal("Todos mods foram salvos com sucesso", Click(form.Button5))
+        Assert.Equal("Todos mods foram salvos com sucesso", Click(form.BackupButton))
         Assert.Equal({"a.bak", "b.bak"}, Directory.GetFiles(Path.Combine(folder, "CLEOTool")).Select(AddressOf Path.GetFileName).OrderBy(Function(name) name))
         Assert.Equal("B", File.ReadAllText(Path.Combine(folder, "CLEOTool", "b.bak")))
         Assert.Equal(File.ReadAllText(Path.Combine(folder, "vorbisFile.dll")), File.ReadAllText(Path.Combine(folder, "c:", "GtaTool", "vorbisFile.dll")))
@@ -201,12 +201,12 @@ Public Class Form1Tests
     <Fact>
     Public Sub Restore_BringsBackupBackAsScripts()
         Connect()
-        Assert.Equal("Nao existem backups de scripts", Click(form.Button8))
+        Assert.Equal("Nao existem backups de scripts", Click(form.RestoreButton))
         Write("cleo\a.cs", "A")
         Write("cleo\b.cs", "B")
-        Click(form.Button5)
-        Click(form.Button6)
-        Assert.Equal("Todos mods foram restaurados com sucesso", Click(form.Button8))
+        Click(form.BackupButton)
+        Click(form.DeleteModsButton)
+        Assert.Equal("Todos mods foram restaurados com sucesso", Click(form.RestoreButton))
         Assert.Equal("A", File.ReadAllText(Path.Combine(folder, "cleo", "a.cs")))
         Assert.Equal("B", File.ReadAllText(Path.Combine(folder, "cleo", "b.cs")))
     End Sub
